@@ -203,9 +203,7 @@
     ReadOnly Property USB_Bridge_Status() As Boolean
         Get
             'Check the USB-I2C bridge
-            MyConnector.targetAttached()
-            Dim USBBridgeAttached As Boolean
-            Return (USBBridgeAttached)
+            Return MyConnector.targetAttached()
         End Get
     End Property
 

@@ -23,8 +23,8 @@ Public Class Form2
         Else
             Conn2 = False
         End If
-        ' Hides rather than closes, so the chosen options persist.
-        Me.Hide()
+        ' Closing a modal dialog hides it without disposing it, so the chosen options persist.
+        Me.Close()
     End Sub
 
 End Class

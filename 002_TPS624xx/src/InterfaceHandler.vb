@@ -248,9 +248,9 @@ Public Class InterfaceHandler
         Dim displayMode As myByte.ModeType 'type of display
 
         If myPreferences.BitWeight Then 'display bit weights
-            displayMode = myByte.ModeType.bitWeight
+            displayMode = myByte.ModeType.BitWeightMode
         Else
-            displayMode = myByte.ModeType.value 'display bit values (0 or 1)
+            displayMode = myByte.ModeType.BitValueMode 'display bit values (0 or 1)
         End If
         f.reg00.BitClearBackColor = myPreferences.OffBackColor 'color of the background if a bit is turned off
         f.reg00.BitClearForeColor = myPreferences.OffFontColor 'color of the bit label if a bit is turned off
@@ -343,6 +343,7 @@ Public Class InterfaceHandler
                     myDevice.WriteByteToVirtualDevice(CType(myDevice.DEF_1_High And 127, Byte))
                     myDevice.WriteByteToVirtualDevice(CType(myDevice.DEF_2 And 127, Byte))
                 End If
+                RefreshEntireScreen(f) 'show the new bytes, then mark the rows as not yet written
                 f.cmdWrite00.ForeColor = Color.Red
                 f.cmdWrite01.ForeColor = Color.Red
                 f.cmdWrite02.ForeColor = Color.Red
@@ -356,11 +357,11 @@ Public Class InterfaceHandler
                     PollingIsEnabled = False
                     chbox.Text = "Polling Off"
                 End If
+                RefreshEntireScreen(f)
             Case Else
 
                 'Do nothing
         End Select
-        RefreshEntireScreen(f)
     End Sub
     'executes if the displayed value changes
     'both Registers = either Hex or Decimal

@@ -167,10 +167,32 @@ Imports System.Runtime.Serialization.Formatters.Binary
     End Property
 
     Public Function SaveToDisk(ByVal Path As String) As Boolean
-
+        Try
+            Using Saver As Stream = File.Create(Path)
+                Dim mySoapFormatter As New SoapFormatter
+                mySoapFormatter.Serialize(Saver, Me)
+            End Using
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
     End Function
+    ''' <summary>
+    ''' Reads a file written by SaveToDisk back into this object, every stored field.
+    ''' </summary>
     Public Function LoadFromDisk(ByVal Path As String) As Boolean
-
+        Try
+            Dim Loaded As Preferences
+            Using Opener As Stream = File.OpenRead(Path)
+                Dim mySoapFormatter As New SoapFormatter
+                Loaded = DirectCast(mySoapFormatter.Deserialize(Opener), Preferences)
+            End Using
+            Dim Fields As Reflection.MemberInfo() = FormatterServices.GetSerializableMembers(GetType(Preferences))
+            FormatterServices.PopulateObjectMembers(Me, Fields, FormatterServices.GetObjectData(Loaded, Fields))
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
     End Function
 
 End Class

@@ -13,12 +13,12 @@ Public Class fclsPassword
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         PasswordCheckedOut = False
-        Me.Hide()
+        Me.Close()
     End Sub
 
     ''' <summary>
-    ''' Returns True only after an accepted password. The form is hidden, not closed, so it can be
-    ''' shown again.
+    ''' Returns True only after an accepted password. Closing a modal form does not dispose it, so it
+    ''' can be shown again.
     ''' </summary>
     Public Overloads Function ShowDialog(ByVal DefaultPassword As String) As Boolean
         myDefaultPassword = New String(DefaultPassword)
@@ -51,8 +51,8 @@ Public Class fclsPassword
         Else
             MsgBox("Invalid Password", MsgBoxStyle.Exclamation, "")
         End If
-        ' Hiding ends the modal ShowDialog in both cases.
-        Me.Hide()
+        ' Closing ends the modal ShowDialog in both cases.
+        Me.Close()
     End Sub
 
 End Class

@@ -11,9 +11,9 @@ Public Class frmDisclaimer
     End Sub
 
     ''' <summary>
-    ''' Hides rather than closes, so this instance can be shown again.
+    ''' Closing a modal dialog hides it without disposing it, so this instance can be shown again.
     ''' </summary>
     Private Sub cmdReturn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReturn.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 End Class

@@ -954,7 +954,7 @@ Partial Class frmGUI
         Me.reg02.BitReadOnlySetForeColor = System.Drawing.Color.DarkGray
         Me.reg02.BitSetBackColor = System.Drawing.SystemColors.ActiveCaption
         Me.reg02.BitSetForeColor = System.Drawing.Color.White
-        Me.reg02.DisplayMode = ByteControl.myByte.ModeType.Hex
+        Me.reg02.DisplayMode = ByteControl.myByte.ModeType.BitWeightMode
         Me.reg02.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
         Me.reg02.Location = New System.Drawing.Point(10, 4)
         Me.reg02.Name = "reg02"
@@ -971,7 +971,7 @@ Partial Class frmGUI
         Me.reg01.BitReadOnlySetForeColor = System.Drawing.Color.DarkGray
         Me.reg01.BitSetBackColor = System.Drawing.SystemColors.ActiveCaption
         Me.reg01.BitSetForeColor = System.Drawing.Color.White
-        Me.reg01.DisplayMode = ByteControl.myByte.ModeType.Hex
+        Me.reg01.DisplayMode = ByteControl.myByte.ModeType.BitWeightMode
         Me.reg01.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
         Me.reg01.Location = New System.Drawing.Point(10, 3)
         Me.reg01.Name = "reg01"
@@ -988,7 +988,7 @@ Partial Class frmGUI
         Me.reg00.BitReadOnlySetForeColor = System.Drawing.Color.DarkGray
         Me.reg00.BitSetBackColor = System.Drawing.SystemColors.ActiveCaption
         Me.reg00.BitSetForeColor = System.Drawing.Color.White
-        Me.reg00.DisplayMode = ByteControl.myByte.ModeType.Hex
+        Me.reg00.DisplayMode = ByteControl.myByte.ModeType.BitWeightMode
         Me.reg00.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
         Me.reg00.Location = New System.Drawing.Point(7, 4)
         Me.reg00.Name = "reg00"
@@ -1005,7 +1005,7 @@ Partial Class frmGUI
         Me.reg03.BitReadOnlySetForeColor = System.Drawing.Color.DarkGray
         Me.reg03.BitSetBackColor = System.Drawing.SystemColors.ActiveCaption
         Me.reg03.BitSetForeColor = System.Drawing.Color.White
-        Me.reg03.DisplayMode = ByteControl.myByte.ModeType.Hex
+        Me.reg03.DisplayMode = ByteControl.myByte.ModeType.BitWeightMode
         Me.reg03.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
         Me.reg03.Location = New System.Drawing.Point(58, 3)
         Me.reg03.Name = "reg03"
