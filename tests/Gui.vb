@@ -1,0 +1,96 @@
+Imports System.IO
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Drives the program's windows as its user does: opens frmGUI as frmDeviceSelection does, answers
+''' the modal dialogs that the code under test opens, and reads what reached the bridge stand-in
+''' (its lines on standard output).
+''' </summary>
+Module Gui
+    Public Const Part0 As String = "TPS62400/20"
+    Public Const Part1 As String = "TPS62401"
+    ''' <summary>The texts of the message boxes closed by CloseMessageBox.</summary>
+    Public Messages As New List(Of String)
+    Private Output As New StringWriter
+
+    ''' <summary>
+    ''' Opens frmGUI for a part and waits until its Shown handler is done; for TPS62400/20 it answers
+    ''' the Connections dialog first. The bridge lines are collected from here on.
+    ''' </summary>
+    Public Function OpenMain(ByVal part As String, Optional ByVal def1Linked As Boolean = False, Optional ByVal adj2Linked As Boolean = False) As TPS624xx.frmGUI
+        Output = New StringWriter
+        Console.SetOut(Output)
+        Messages.Clear()
+        Dim f As New TPS624xx.frmGUI(part)
+        Dim shown As Boolean = False
+        AddHandler f.Shown, Sub() shown = True
+        If part = Part0 Then
+            Answer("Form2", Sub(d)
+                                Dim connections As TPS624xx.Form2 = d
+                                connections.RadioButton_Conn1_YES.Checked = def1Linked
+                                connections.RadioButton_Conn2_YES.Checked = adj2Linked
+                                connections.Button1.PerformClick()
+                            End Sub)
+        End If
+        f.Show()
+        WaitFor(Function() shown)
+        Return f
+    End Function
+
+    ''' <summary>Pumps the message loop until the condition holds (five seconds at most).</summary>
+    Public Sub WaitFor(ByVal condition As Func(Of Boolean))
+        Dim limit As Date = Date.Now.AddSeconds(5)
+        Do Until condition() OrElse Date.Now > limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        Loop
+        Assert.True(condition(), "waited five seconds in vain")
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next modal dialog of the given type (by name) from a timer, since the code under
+    ''' test waits in its ShowDialog.
+    ''' </summary>
+    Public Sub Answer(ByVal typeName As String, ByVal reply As Action(Of Form))
+        Dim t As New Timer With {.Interval = 20}
+        AddHandler t.Tick, Sub()
+                               Dim d As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(o) o.Modal AndAlso o.GetType().Name = typeName)
+                               If d Is Nothing Then Return
+                               t.Dispose()
+                               reply(d)
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>Closes the next message box and keeps its text in Messages.</summary>
+    Public Sub CloseMessageBox()
+        Answer("MessageBoxForm", Sub(d)
+                                     Messages.Add(CStr(d.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(d)))
+                                     d.Close()
+                                 End Sub)
+    End Sub
+
+    ''' <summary>Types a path into the next file dialog and presses its Save or Open button.</summary>
+    Public Sub ChooseFile(ByVal path As String)
+        Answer("DialogForm", Sub(d)
+                                 d.Controls.OfType(Of ComboBox)().First().Text = path
+                                 d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+                             End Sub)
+    End Sub
+
+    ''' <summary>The lines the bridge stand-in printed since OpenMain.</summary>
+    Public Function BridgeLines() As String()
+        Return Output.ToString().Split({vbLf, vbCr}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
+    ''' <summary>The data bytes of the EasyScale writes that reached the board, in hex.</summary>
+    Public Function Writes() As String()
+        Return BridgeLines().Where(Function(l) l.Contains(" write ")).Select(Function(l) l.Split(" "c)(5)).ToArray()
+    End Function
+
+    Public Function Bit(ByVal row As ByteControl.myByte, ByVal index As Integer) As Button
+        Return CType(row.Controls("cmd" & index), Button)
+    End Function
+End Module
