@@ -51,12 +51,20 @@ Module Gui
 
     ''' <summary>
     ''' Answers the next modal dialog of the given type (by name) from a timer, since the code under
-    ''' test waits in its ShowDialog.
+    ''' test waits in its ShowDialog. A dialog still waiting after three seconds is closed, and its
+    ''' type goes into Messages, so that a test fails rather than hangs.
     ''' </summary>
     Public Sub Answer(ByVal typeName As String, ByVal reply As Action(Of Form))
         Dim t As New Timer With {.Interval = 20}
+        Dim limit As Date = Date.Now.AddSeconds(3)
         AddHandler t.Tick, Sub()
-                               Dim d As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(o) o.Modal AndAlso o.GetType().Name = typeName)
+                               Dim modal As Form() = Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Modal).ToArray()
+                               Dim d As Form = modal.LastOrDefault(Function(o) o.GetType().Name = typeName)
+                               If d Is Nothing AndAlso Date.Now > limit AndAlso modal.Any() Then
+                                   t.Dispose()
+                                   Messages.Add("unanswered " & modal.Last().GetType().Name)
+                                   modal.Last().Close()
+                               End If
                                If d Is Nothing Then Return
                                t.Dispose()
                                reply(d)
@@ -75,7 +83,7 @@ Module Gui
     ''' <summary>Types a path into the next file dialog and presses its Save or Open button.</summary>
     Public Sub ChooseFile(ByVal path As String)
         Answer("DialogForm", Sub(d)
-                                 d.Controls.OfType(Of ComboBox)().First().Text = path
+                                 d.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
                                  d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
                              End Sub)
     End Sub
@@ -89,6 +97,14 @@ Module Gui
     Public Function Writes() As String()
         Return BridgeLines().Where(Function(l) l.Contains(" write ")).Select(Function(l) l.Split(" "c)(5)).ToArray()
     End Function
+
+    ''' <summary>
+    ''' Raises a control's Click as a user's click does, also for the preferences page's buttons,
+    ''' which the program keeps hidden.
+    ''' </summary>
+    Public Sub Click(ByVal control As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
+    End Sub
 
     Public Function Bit(ByVal row As ByteControl.myByte, ByVal index As Integer) As Button
         Return CType(row.Controls("cmd" & index), Button)
