@@ -46,6 +46,7 @@ Public Class StartTests
     Public Sub Connections_dialog_Yes_turns_the_linked_combo_into_its_voltage_list()
         Using f As frmGUI = OpenMain(Part0, def1Linked:=True, adj2Linked:=False)
             Assert.True(f.chkDEF_1.Checked)
+            Assert.True(f.Enabled)
             Assert.Equal("0.600 V", f.cboDEF_1_Low.Items(0))
             Assert.Equal("0.825 V", f.cboDEF_1_Low.Items(1))
             Assert.Equal("Set By R4/R5", f.cboDEF_2.Items(0))
