@@ -31,6 +31,7 @@ Public Class StartTests
             Assert.Equal(Format(Now, "d"), f.StatusStrip1.Items(2).Text)
             For Each row As ByteControl.myByte In {f.reg00, f.reg01, f.reg02}
                 Assert.Equal({False, False, False, True}, {Bit(row, 7).Enabled, Bit(row, 6).Enabled, Bit(row, 5).Enabled, Bit(row, 4).Enabled})
+                Assert.InRange(Bit(row, 0).Right, row.Width - 4, row.Width + 4)
             Next
             Assert.Equal(32, f.cboDEF_1_Low.Items.Count)
             Assert.Equal(def1Low0, f.cboDEF_1_Low.Items(0))

@@ -323,7 +323,9 @@ Public Class myByte
     Public Event UserChanged(ByRef sender As Object)
 
 
-    Private Sub myByte_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    ' Layout runs this too, so the buttons are laid out again after a form's auto-scaling has
+    ' scaled them.
+    Private Sub myByte_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize, MyBase.Layout
 
         Dim button As Button
         ' Width / 8 is a Double rounded to Long, with halves going to the even number. A width of
