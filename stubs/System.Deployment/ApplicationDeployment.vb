@@ -1,9 +1,7 @@
+' Stand-in for ClickOnce's ApplicationDeployment, which Mono's System.Deployment lacks. This
+' program is never a ClickOnce install, so IsNetworkDeployed is False and CurrentDeployment
+' throws, as ClickOnce does for such a program.
 Namespace Application
-    ''' <summary>
-    ''' Stand-in for ClickOnce's ApplicationDeployment, which Mono's System.Deployment lacks. This
-    ''' program is never a ClickOnce install, so IsNetworkDeployed is False and CurrentDeployment
-    ''' throws, as ClickOnce does for such a program.
-    ''' </summary>
     Public NotInheritable Class ApplicationDeployment
         Private Sub New()
         End Sub
