@@ -1,6 +1,6 @@
 Imports TPS624xx
 
-''' <summary>Jobs 15, 17 and 19: the Help links, Test Mode and the disclaimer.</summary>
+''' <summary>Jobs 15 to 17 and 19: the Help links, File > Exit, Test Mode and the disclaimer.</summary>
 Public Class MenuTests
     <Fact>
     Public Sub Datasheet_link_goes_to_the_desktop_which_has_no_browser_here_so_URL_not_Found()
@@ -46,6 +46,19 @@ Public Class MenuTests
             f.MyInterface.MenuItemPressed("Disclaimer", f)
             Assert.Equal("Disclaimer", title)
             Assert.True(f.Enabled)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Job 16 ends the process (End in CloseSoftware), so this goes up to it: the File menu offers
+    ''' the item whose caption MenuItemPressed takes as "Exit".
+    ''' </summary>
+    <Fact>
+    Public Sub File_Exit_is_offered_under_the_caption_that_ends_the_program()
+        Using f As frmGUI = OpenMain(Part1)
+            Assert.Contains(f.mnuFileExit, f.mnuFile.DropDownItems.Cast(Of ToolStripItem)())
+            Assert.Equal("Exit", f.mnuFileExit.Text)
+            Assert.True(f.mnuFileExit.Enabled)
         End Using
     End Sub
 End Class
