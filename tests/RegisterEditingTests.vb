@@ -23,7 +23,7 @@ Public Class RegisterEditingTests
             f.cmdWrite02.PerformClick()
             Assert.Equal({"A8", "C1"}, Writes())
             Assert.Equal(Color.Black, f.cmdWrite02.ForeColor)
-            Assert.Equal("ack asked True ack given True", BridgeLines().Last().Substring(BridgeLines().Last().IndexOf("ack asked")))
+            Assert.EndsWith("ack asked True ack given True", BridgeLines().Last())
             f.cmdWriteAll.PerformClick()
             Assert.Equal({"A8", "C1", "9F", "A8", "C1"}, Writes())
             Assert.Equal("193", f.lblReg02.Text)
