@@ -20,8 +20,7 @@ Module Gui
     ''' the Connections dialog first. The bridge lines are collected from here on.
     ''' </summary>
     Public Function OpenMain(ByVal part As String, Optional ByVal def1Linked As Boolean = False, Optional ByVal adj2Linked As Boolean = False) As TPS624xx.frmGUI
-        Output = New StringWriter
-        Console.SetOut(Output)
+        CaptureBridgeLines()
         Messages.Clear()
         Dim f As New TPS624xx.frmGUI(part)
         Dim shown As Boolean = False
@@ -88,7 +87,13 @@ Module Gui
                              End Sub)
     End Sub
 
-    ''' <summary>The lines the bridge stand-in printed since OpenMain.</summary>
+    ''' <summary>Collects the bridge stand-in's lines from here on.</summary>
+    Public Sub CaptureBridgeLines()
+        Output = New StringWriter
+        Console.SetOut(Output)
+    End Sub
+
+    ''' <summary>The lines the bridge stand-in printed since CaptureBridgeLines.</summary>
     Public Function BridgeLines() As String()
         Return Output.ToString().Split({vbLf, vbCr}, StringSplitOptions.RemoveEmptyEntries)
     End Function
