@@ -29,24 +29,35 @@ Public Class MacroTests
             Assert.Equal({"00h,5,100", "'comment", "'Err: data > 31: 02h,40,1", "01h,3,1"}, listed)
             Assert.Equal({"A8", "85", "A3"}, Writes())
             Assert.Equal({"133", "163", "192"}, {f.lblReg00.Text, f.lblReg01.Text, f.lblReg02.Text})
+            ' Close gives the main window back.
+            Assert.True(f.Enabled)
+            Bit(f.reg00, 1).PerformClick()
+            Assert.Equal("135", f.lblReg00.Text)
         End Using
     End Sub
 
     <Fact>
-    Public Sub Run_with_Loop_repeats_the_file_until_Pause()
+    Public Sub Run_with_Loop_repeats_the_file_until_Pause_or_Close()
         Using f As frmGUI = OpenMain(Part1)
+            Dim written As Integer
             RunMacro(f, {"00h,1,10", "02h,2,10"},
                      Sub(macro)
                          macro.chkLoop.Checked = True
                          macro.cmdRun.PerformClick()
                          WaitFor(Function() Writes().Length >= 6)
                          macro.cmdPause.PerformClick()
-                         Dim written As Integer = Writes().Length
+                         written = Writes().Length
                          Threading.Thread.Sleep(50)
                          Application.DoEvents()
                          Assert.Equal(written, Writes().Length)
                          Assert.True(macro.cmdRun.Enabled)
+                         macro.cmdRun.PerformClick()
+                         WaitFor(Function() Writes().Length >= written + 4)
                      End Sub)
+            written = Writes().Length
+            Threading.Thread.Sleep(100)
+            Application.DoEvents()
+            Assert.Equal(written, Writes().Length)
             Assert.Equal({"A8", "81", "C2", "81", "C2"}, Writes().Take(5))
         End Using
     End Sub

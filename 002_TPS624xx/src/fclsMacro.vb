@@ -91,7 +91,8 @@ Public Class fclsMacro
     End Function
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
-        Me.Dispose()
+        Timer1.Stop()
+        Me.Close()
     End Sub
 
     Private Sub cmdRun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRun.Click
