@@ -1,16 +1,13 @@
 ''' <summary>
 ''' Stand-in for the USB-to-EasyScale bridge driver and the TPS624xx EVM board behind it (a device
-''' that can't be had here). It acts as a bridge with the EVM at address &amp;H4E attached, keeps the
-''' bytes written in the simulated board's registers and prints each write and mode-pin change as
-''' one line on standard output. With the environment variable XUSB_BRIDGE=absent it reports no
-''' bridge and no board.
+''' that can't be had here). It acts as a bridge with the EVM at address &amp;H4E attached and prints
+''' each write and mode-pin change as one line on standard output. With the environment variable
+''' XUSB_BRIDGE=absent it reports no bridge and no board.
 ''' </summary>
 Public Class xUSBProtocol
     Private Const EVMAddress As Byte = &H4E
     Private _firmware As Byte()
     Private _version As String = ""
-    Private _registers(3) As Byte
-    Private _modePin As Boolean
 
     Public Enum EasyScaleSpeed
         Speed_E2C_35kHz = 1
@@ -59,16 +56,11 @@ Public Class xUSBProtocol
     End Sub
 
     ''' <summary>
-    ''' Sends one EasyScale byte; the board keeps it in the register that bits 6:5 select and
-    ''' acknowledges it when asked to.
+    ''' Sends one EasyScale byte; the board acknowledges it when asked to.
     ''' </summary>
     Public Function easyScale_WriteByteToRegister_V2(ByVal address As Byte, ByVal data As Byte, ByVal speed As EasyScaleSpeed, ByVal ack As Boolean, ByVal pfm As Boolean, ByRef returnAck As Boolean) As Status
         Dim delivered As Boolean = targetAttached() And address = EVMAddress
         returnAck = delivered And ack
-        If delivered Then
-            _registers((data >> 5) And 3) = data
-            _modePin = pfm
-        End If
         Console.WriteLine("xUSB: write address {0:X2} data {1:X2} speed {2} ack asked {3} ack given {4}", address, data, speed, ack, returnAck)
         If delivered Then Return Status.NoError
         Return Status.TargetNotFound
@@ -76,7 +68,6 @@ Public Class xUSBProtocol
 
     Public Function easyScale_ChangeModePin(ByVal enable As Boolean) As Status
         If Not targetAttached() Then Return Status.TargetNotFound
-        _modePin = enable
         Console.WriteLine("xUSB: mode pin {0}", enable)
         Return Status.NoError
     End Function
