@@ -20,6 +20,8 @@ Module Gui
     ''' the Connections dialog first. The bridge lines are collected from here on.
     ''' </summary>
     Public Function OpenMain(ByVal part As String, Optional ByVal def1Linked As Boolean = False, Optional ByVal adj2Linked As Boolean = False) As TPS624xx.frmGUI
+        ' Mono's file dialogs fall back to the desktop folder when the last one used is gone
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Path.GetTempPath())
         CaptureBridgeLines()
         Messages.Clear()
         Dim f As New TPS624xx.frmGUI(part)
