@@ -61,6 +61,14 @@ Public Class FileTests
             Assert.StartsWith("Error Opening File", Messages.Single())
             Assert.Equal("File wasn't Loaded.", f.StatusStrip1.Items(0).Text)
             Assert.Equal("131", f.lblReg00.Text)
+            ' A SOAP file of a type that the program does not write is refused as not its own.
+            Using s As Stream = File.Create(fileName)
+                Call New SoapFormatter().Serialize(s, New Specialized.StringCollection())
+            End Using
+            ChooseFile(fileName)
+            CloseMessageBox()
+            f.mnuFile_LoadConfig.PerformClick()
+            Assert.Contains("wasn't created with this application", Messages.Last())
         End Using
     End Sub
 End Class

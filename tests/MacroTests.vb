@@ -63,6 +63,38 @@ Public Class MacroTests
     End Sub
 
     <Fact>
+    Public Sub Run_waits_a_delay_longer_than_32767_ms()
+        Using f As frmGUI = OpenMain(Part1)
+            RunMacro(f, {"00h,1,40000", "02h,2,1"},
+                     Sub(macro)
+                         macro.cmdRun.PerformClick()
+                         WaitFor(Function() Writes().Length >= 2)
+                         Threading.Thread.Sleep(50)
+                         Application.DoEvents()
+                         Assert.Equal(40000, macro.Timer1.Interval)
+                     End Sub)
+            Assert.Equal({"A8", "81"}, Writes())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Run_and_Step_do_nothing_for_an_empty_file_or_with_no_line_selected()
+        Using f As frmGUI = OpenMain(Part1)
+            For Each lines As String() In {New String() {}, New String() {"00h,5,1"}}
+                RunMacro(f, lines,
+                         Sub(macro)
+                             macro.lbMacro.SelectedIndex = -1
+                             macro.cmdRun.PerformClick()
+                             macro.cmdStep.PerformClick()
+                             Threading.Thread.Sleep(50)
+                             Application.DoEvents()
+                         End Sub)
+            Next
+            Assert.Equal({"A8"}, Writes())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Bad_delays_data_registers_and_commands_are_marked_and_01h_is_skipped_on_TPS62400_20()
         Using f As frmGUI = OpenMain(Part0)
             Dim listed As String() = Nothing

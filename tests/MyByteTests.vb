@@ -49,6 +49,7 @@ Public Class MyByteTests
         Dim bits As New myByte
         Using host As Form = Shown(bits)
             bits.updateByteValue(&H1)
+            Assert.NotEqual(Bit(bits, 1).BackColor, Bit(bits, 0).BackColor)
             bits.BitSetBackColor = Color.Red
             Assert.NotEqual(Color.Red, Bit(bits, 0).BackColor)
             bits.updateByteValue(&H1)

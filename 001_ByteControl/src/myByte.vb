@@ -34,12 +34,12 @@ Public Class myByte
         ReadOnlySetBackColor = New Color
         ReadOnlySetForeColor = New Color
         'Initialize the colors for active, inactive, readonly active and readonly inactive.
-        'Default value of back color is the system control color.
-        SetBackColor = Me.BackColor
+        'Set bits default to the system highlight colors, cleared bits to the system control color.
+        SetBackColor = SystemColors.Highlight
         ' This captures BackColor at construction. Later changes to the control's BackColor do not
         ' reach the bits.
         ClearBackColor = Me.BackColor
-        SetForeColor = Color.Black
+        SetForeColor = SystemColors.HighlightText
         ClearForeColor = Color.Black
         ReadOnlyClearBackColor = Color.LightGray
         ReadOnlyClearForeColor = Color.DarkGray

@@ -410,15 +410,15 @@
     End Sub
 
     ''' <summary>
-    ''' Writes in the order DEF_1_Low, DEF_1_High, DEF_2. The individual results are ignored, so
-    ''' this always returns True.
+    ''' Writes in the order DEF_1_Low, DEF_1_High, DEF_2, all three even after a failed one, and
+    ''' returns True only if every write succeeded.
     ''' </summary>
     Public Function LoadAllRegistersIntoEVM() As Boolean
         Dim returnAck As Boolean
-        WriteByteToDevice(_DEF_1_Low, returnAck)
-        WriteByteToDevice(_DEF_1_High, returnAck)
-        WriteByteToDevice(_DEF_2, returnAck)
-        Return True
+        Dim allWritten As Boolean = WriteByteToDevice(_DEF_1_Low, returnAck)
+        allWritten = WriteByteToDevice(_DEF_1_High, returnAck) And allWritten
+        allWritten = WriteByteToDevice(_DEF_2, returnAck) And allWritten
+        Return allWritten
     End Function
 
 

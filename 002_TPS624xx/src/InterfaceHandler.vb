@@ -55,7 +55,7 @@ Public Class InterfaceHandler
             MainForm.chkDEF_1.Enabled = True
         End If
         MainForm.optDecimal.Checked = True 'default unless changed
-        PreferenceListChanged("General", MainForm) 'show the register form upon opening
+        PreferenceListChanged("Registers", MainForm) 'show the register form upon opening
         LoadPreferencesFile(MainForm)
 
         UpdatingInterfaceNow = False ' the software is done updating the form
@@ -95,17 +95,17 @@ Public Class InterfaceHandler
     Private Sub SaveConfigurationFile(ByRef f As frmGUI)
         Dim Saver As Stream 'filestream locator
         Dim fileName As String
-        f.OpenFileDialog1.InitialDirectory = myPreferences.ConfigPath 'store file in configpath
-        If f.OpenFileDialog1.CheckPathExists Then
+        f.SaveFileDialog1.InitialDirectory = myPreferences.ConfigPath 'store file in configpath
+        If Directory.Exists(myPreferences.ConfigPath) Then
             ' if path exists do nothing extra
         Else
-            f.OpenFileDialog1.InitialDirectory = "" 'if path does not exist, use no path
+            f.SaveFileDialog1.InitialDirectory = "" 'if path does not exist, use no path
         End If
         f.SaveFileDialog1.Filter = "TPS624xx Files (*.xml) |*.xml" 'specify file type - provide history of file type
         f.SaveFileDialog1.DefaultExt = "xml" 'default file type
         f.SaveFileDialog1.OverwritePrompt = True 'ask before overwriting
         f.SaveFileDialog1.Title = "Save Configuration File As ..." 'title of save screen
-        f.OpenFileDialog1.RestoreDirectory = True 'attempt to restore directory
+        f.SaveFileDialog1.RestoreDirectory = True 'attempt to restore directory
         If f.SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             fileName = f.SaveFileDialog1.FileName 'get file name
 
@@ -131,7 +131,7 @@ Public Class InterfaceHandler
     Private Sub LoadConfigurationFile(ByRef f As frmGUI)
         Dim Opener As FileStream
         f.OpenFileDialog1.InitialDirectory = myPreferences.ConfigPath 'get default directory
-        If f.OpenFileDialog1.CheckPathExists Then
+        If Directory.Exists(myPreferences.ConfigPath) Then
             ' if path exists do nothing extra
         Else
             f.OpenFileDialog1.InitialDirectory = "" 'if path does not exist, use no path
@@ -143,7 +143,7 @@ Public Class InterfaceHandler
 
         If f.OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             Dim LoadedDevice As Device
-            Dim mySoapFormatter As Object = New SoapFormatter ' creator to read file
+            Dim mySoapFormatter As Object = New SoapFormatter With {.Binder = New ConfigurationFileBinder} ' creator to read file, of the program's own types only
             Try
                 Opener = File.OpenRead(f.OpenFileDialog1.FileName) 'create stream object
                 LoadedDevice = New Device(myDevice.ControllerInfo.PN)
@@ -198,7 +198,7 @@ Public Class InterfaceHandler
     'loads the current preferences
     Private Sub LoadPreferencesFile(ByRef f As frmGUI)
         Dim Opener As Stream
-        Dim mySoapFormatter As New SoapFormatter ' creator to read file
+        Dim mySoapFormatter As New SoapFormatter With {.Binder = New ConfigurationFileBinder} ' creator to read file, of the program's own types only
         Dim fileName As String = "preferences.xml"
         Dim myFile As FileInfo
         Try
@@ -588,7 +588,7 @@ Public Class InterfaceHandler
                 MessageBox.Show("The file could not be read.", Ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return
             End Try
-            macroForm.lbMacro.SelectedIndex = 0
+            If macroForm.lbMacro.Items.Count > 0 Then macroForm.lbMacro.SelectedIndex = 0
             macroForm.ShowDialog()
         End If
     End Sub

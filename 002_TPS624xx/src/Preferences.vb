@@ -184,7 +184,7 @@ Imports System.Runtime.Serialization.Formatters.Binary
         Try
             Dim Loaded As Preferences
             Using Opener As Stream = File.OpenRead(Path)
-                Dim mySoapFormatter As New SoapFormatter
+                Dim mySoapFormatter As New SoapFormatter With {.Binder = New ConfigurationFileBinder}
                 Loaded = DirectCast(mySoapFormatter.Deserialize(Opener), Preferences)
             End Using
             Dim Fields As Reflection.MemberInfo() = FormatterServices.GetSerializableMembers(GetType(Preferences))

@@ -97,6 +97,7 @@ Public Class fclsMacro
 
     Private Sub cmdRun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRun.Click
         _nextValidLineIndex = lbMacro.SelectedIndex
+        If _nextValidLineIndex = -1 Then Return
         cmdRun.Enabled = False
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         Timer1.Start()
@@ -132,8 +133,7 @@ Public Class fclsMacro
             cmdRun.Enabled = True
             Me.Cursor = System.Windows.Forms.Cursors.Default
         Else
-            ' Delays must fit Int16 (up to 32767 ms); Convert.ToInt16 throws above that.
-            Timer1.Interval = Convert.ToInt16(delayTime)
+            Timer1.Interval = delayTime
             Timer1.Start()
         End If
         Return
@@ -143,6 +143,7 @@ Public Class fclsMacro
         Timer1.Stop()
         Me.Cursor = System.Windows.Forms.Cursors.Default
         cmdRun.Enabled = True
+        If lbMacro.SelectedIndex = -1 Then Return
         ' A single step ignores the line's delay.
         ExecuteLineReturnDelayTime(lbMacro.Items.Item(lbMacro.SelectedIndex))
         _nextValidLineIndex = SelectNextLine(lbMacro.SelectedIndex)
@@ -159,7 +160,7 @@ Public Class fclsMacro
     End Sub
 
     Private Sub fclsMacro_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        SelectNextLine(-1)
+        lbMacro.SelectedIndex = SelectNextLine(-1)
     End Sub
 
 

@@ -22,6 +22,7 @@ Public Class fclsPassword
     ''' </summary>
     Public Overloads Function ShowDialog(ByVal DefaultPassword As String) As Boolean
         myDefaultPassword = New String(DefaultPassword)
+        PasswordCheckedOut = False
 
         Try
             Me.ShowDialog()
