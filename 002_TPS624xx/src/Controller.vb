@@ -8,9 +8,8 @@
     Private tpsMinDEF1Low, tpsMinDEF1High, tpsMinDEF2 As Double ' minimum DEFs
 
     Public Sub New(ByVal PN As String)
-        ' The text is unchanged by the Char() round trip, so the Select Case in
-        ' setControllerProperties compares the given text as is.
-        tpscntrlType = CType(PN, Char())
+        ' The Select Case in setControllerProperties compares the given text as is.
+        tpscntrlType = PN
         ' Nothing assigned to a Double gives 0, so every limit starts at 0 until
         ' setControllerProperties runs.
         Me.tpsminVout = Nothing

@@ -230,7 +230,7 @@
     ReadOnly Property BridgeVersionNeeded() As String
         Get
             ' CStr of a Byte is decimal, so this gives "18.2.1".
-            Return CType(CStr(_FirmwareFamilyCode) + "." + CStr(_FirmwareMajorVersion) + "." + CStr(_FirmwareMinorVersion), Char())
+            Return CStr(_FirmwareFamilyCode) + "." + CStr(_FirmwareMajorVersion) + "." + CStr(_FirmwareMinorVersion)
         End Get
     End Property
 

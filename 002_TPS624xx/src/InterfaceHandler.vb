@@ -143,11 +143,11 @@ Public Class InterfaceHandler
 
         If f.OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             Dim LoadedDevice As Device
-            Dim mySoapFormatter As Object = New SoapFormatter With {.Binder = New ConfigurationFileBinder} ' creator to read file, of the program's own types only
+            Dim mySoapFormatter As New SoapFormatter With {.Binder = New ConfigurationFileBinder} ' creator to read file, of the program's own types only
             Try
                 Opener = File.OpenRead(f.OpenFileDialog1.FileName) 'create stream object
                 LoadedDevice = New Device(myDevice.ControllerInfo.PN)
-                LoadedDevice = CType(mySoapFormatter.deserialize(Opener), Device) 'store data in preferences object
+                LoadedDevice = CType(mySoapFormatter.Deserialize(Opener), Device) 'store data in preferences object
                 f.StatusStrip1.Items(0).Text = "File Loaded." 'identify that the file loaded
                 LoadedDevice.CreatNewConnector()
                 myDevice = LoadedDevice
@@ -397,7 +397,7 @@ Public Class InterfaceHandler
     'executes if a bit or byte is changed by the user
     Public Sub ByteControlChanged(ByRef ByteControl As myByte, ByRef f As frmGUI)
         If UpdatingInterfaceNow Then Return ' if changed through the interface, don't execute code
-        Dim ValueToDisplayInByteLabel As String = GetValueToDisplayInRegLabel(CType(ByteControl.GetByteValue(), Byte))
+        Dim ValueToDisplayInByteLabel As String = GetValueToDisplayInRegLabel(ByteControl.GetByteValue())
         Select Case ByteControl.Name
             Case "reg00"
                 f.lblReg00.Text = ValueToDisplayInByteLabel
@@ -821,7 +821,7 @@ Public Class InterfaceHandler
     End Sub
 
     Public Sub UpdateByteValueLabel(ByRef ByteControl As myByte, ByRef f As frmGUI)
-        Dim ByteToDisplayInLabel As String = GetValueToDisplayInRegLabel(CType(ByteControl.GetByteValue(), Byte))
+        Dim ByteToDisplayInLabel As String = GetValueToDisplayInRegLabel(ByteControl.GetByteValue())
 
 
         Select Case ByteControl.Name
@@ -838,7 +838,7 @@ Public Class InterfaceHandler
     End Sub
 
     Public Sub UpdateDef2Combo(ByRef MainForm As frmGUI)
-        Dim OldIndex As Integer = CType(mainform.cboDEF_2.SelectedIndex, Integer)
+        Dim OldIndex As Integer = MainForm.cboDEF_2.SelectedIndex
         MainForm.cboDEF_2.items.clear()
 
         If MyDevice.ControllerInfo.PN = "TPS62400/20" And Not (myPreferences.SetADJ2_to_vout) Then
@@ -858,7 +858,7 @@ Public Class InterfaceHandler
     End Sub
 
     Public Sub UpdateDef1_LowCombo(ByRef MainForm As frmGUI)
-        Dim OldIndex As Integer = CType(mainform.cboDEF_1_Low.SelectedIndex, Integer)
+        Dim OldIndex As Integer = MainForm.cboDEF_1_Low.SelectedIndex
         MainForm.cboDEF_1_Low.items.clear()
 
         If MyDevice.ControllerInfo.PN = "TPS62400/20" And Not (myPreferences.SetDEF1_to_vout) Then
@@ -876,7 +876,7 @@ Public Class InterfaceHandler
         MainForm.cboDEF_1_Low.SelectedIndex = OldIndex
     End Sub
     Public Sub UpdateDef1_HighCombo(ByRef MainForm As frmGUI)
-        Dim OldIndex As Integer = CType(mainform.cboDEF_1_High.SelectedIndex, Integer)
+        Dim OldIndex As Integer = MainForm.cboDEF_1_High.SelectedIndex
         MainForm.cboDEF_1_High.items.clear()
         For DEF_1_High_Index As Integer = 0 To 31 'fill in the combo box
             MainForm.cboDEF_1_High.Items.Add(Format(Calculate_Voltage_From_MultiplierState_DEF_1_High(DEF_1_High_Index), "0.000") & " V")

@@ -14,7 +14,7 @@ Public Class frmDeviceSelection
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Me.DialogResult = DialogResult.OK
-        Dim strIC As New String("")
+        Dim strIC As String = ""
 
         ' optTPS62400 starts checked, so one branch normally sets strIC.
         If optTPS62400.Checked Then
