@@ -302,23 +302,23 @@
     Public Function WriteByteToVirtualDevice(ByVal _byte As Byte) As Boolean
 
 
-        Dim BOOT_REG_REG_RW_REG_Monitor_REG As Byte 'DEF_1_Low=00, DEF_1_High=01, DEF_2=10, invalid=11
+        Dim RegisterSelect As Byte 'DEF_1_Low=00, DEF_1_High=01, DEF_2=10, invalid=11
 
 
         ' Worked example: 0xA8 is 1010 1000. Shifting left gives 0x50, because the Byte drops the
         ' overflow bit, and shifting right by 6 gives 01, which is DEF_1_High.
-        BOOT_REG_REG_RW_REG_Monitor_REG = _byte << 1   'Eliminate R/W bit (bit 7) first; now, bits 6:5 are bits 7:6
-        BOOT_REG_REG_RW_REG_Monitor_REG = BOOT_REG_REG_RW_REG_Monitor_REG >> 6 'Only want bits 7:6 after shifts
+        RegisterSelect = _byte << 1   'Eliminate R/W bit (bit 7) first; now, bits 6:5 are bits 7:6
+        RegisterSelect = RegisterSelect >> 6 'Only want bits 7:6 after shifts
 
         ' After the shifts the value is always 0 to 3, so exactly one branch runs.
-        If (BOOT_REG_REG_RW_REG_Monitor_REG And 3) = 0 Then
+        If (RegisterSelect And 3) = 0 Then
             ' The whole byte is stored, select bits and bit 7 included.
             _DEF_1_Low = _byte
-        ElseIf (BOOT_REG_REG_RW_REG_Monitor_REG And 3) = 1 Then
+        ElseIf (RegisterSelect And 3) = 1 Then
             _DEF_1_High = _byte
-        ElseIf (BOOT_REG_REG_RW_REG_Monitor_REG And 3) = 2 Then
+        ElseIf (RegisterSelect And 3) = 2 Then
             _DEF_2 = _byte
-        ElseIf (BOOT_REG_REG_RW_REG_Monitor_REG And 3) = 3 Then
+        ElseIf (RegisterSelect And 3) = 3 Then
             ' Returns before _Ack is touched, so an invalid byte changes nothing.
             Return (False)   'This is not a valid register, so you can't set a value for this selected byte
         End If

@@ -34,7 +34,7 @@ Partial Class frmGUI
         Me.mnuAnal_Test = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuSupport = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuSupport_DS = New System.Windows.Forms.ToolStripMenuItem
-        Me.TPS6204xDatasheetToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TPS6242xDatasheetToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
         Me.toolMacro = New System.Windows.Forms.ToolStripButton
         Me.toolOpen = New System.Windows.Forms.ToolStripButton
@@ -211,7 +211,7 @@ Partial Class frmGUI
         '
         'mnuSupport
         '
-        Me.mnuSupport.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSupport_DS, Me.TPS6204xDatasheetToolStripMenuItem})
+        Me.mnuSupport.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSupport_DS, Me.TPS6242xDatasheetToolStripMenuItem})
         Me.mnuSupport.Name = "mnuSupport"
         Me.mnuSupport.Size = New System.Drawing.Size(44, 20)
         Me.mnuSupport.Text = "Help"
@@ -222,11 +222,11 @@ Partial Class frmGUI
         Me.mnuSupport_DS.Size = New System.Drawing.Size(178, 22)
         Me.mnuSupport_DS.Text = "TPS6240x Datasheet"
         '
-        'TPS6204xDatasheetToolStripMenuItem
+        'TPS6242xDatasheetToolStripMenuItem
         '
-        Me.TPS6204xDatasheetToolStripMenuItem.Name = "TPS6204xDatasheetToolStripMenuItem"
-        Me.TPS6204xDatasheetToolStripMenuItem.Size = New System.Drawing.Size(178, 22)
-        Me.TPS6204xDatasheetToolStripMenuItem.Text = "TPS6242x Datasheet"
+        Me.TPS6242xDatasheetToolStripMenuItem.Name = "TPS6242xDatasheetToolStripMenuItem"
+        Me.TPS6242xDatasheetToolStripMenuItem.Size = New System.Drawing.Size(178, 22)
+        Me.TPS6242xDatasheetToolStripMenuItem.Text = "TPS6242x Datasheet"
         '
         'ToolStrip1
         '
@@ -1166,7 +1166,7 @@ Partial Class frmGUI
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel5 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents TPS6204xDatasheetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TPS6242xDatasheetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
 

@@ -37,10 +37,10 @@ Public Class frmGUI
     ''' the timer ticks.
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        Dim F_USB_DEVICECHANGE As Integer = &H219
+        Dim WM_DEVICECHANGE As Integer = &H219
         Try
             'make sure that usb events are not fired multiple times because the form was not fully initialized.
-            If m.Msg = F_USB_DEVICECHANGE AndAlso _
+            If m.Msg = WM_DEVICECHANGE AndAlso _
                 LoadingFinished AndAlso _
                 Not _isUSBEventTimerActivated Then
 
@@ -110,7 +110,7 @@ Public Class frmGUI
 #End Region
 
 #Region "MenuStrip"
-    Private Sub mnuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFile_LoadMacro.Click, mnuFile_SaveConfig.Click, mnuFile_LoadConfig.Click, mnuFileExit.Click, mnuAnal_Test.Click, mnuSupport_DS.Click, mnuEdit_Pref.Click, TPS6204xDatasheetToolStripMenuItem.Click
+    Private Sub mnuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFile_LoadMacro.Click, mnuFile_SaveConfig.Click, mnuFile_LoadConfig.Click, mnuFileExit.Click, mnuAnal_Test.Click, mnuSupport_DS.Click, mnuEdit_Pref.Click, TPS6242xDatasheetToolStripMenuItem.Click
         ' The item's displayed Text is passed, so editing a menu caption changes what
         ' MenuItemPressed receives. Unlike most handlers here, this one is not gated by
         ' LoadingFinished.
