@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Runtime.Serialization.Formatters.Soap
 Imports TPS624xx
 
-''' <summary>Jobs 12 and 13: configuration files.</summary>
+''' <summary>Configuration files: saving and loading them.</summary>
 Public Class FileTests
     Private Shared Function NewPath() As String
         Return Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".xml")

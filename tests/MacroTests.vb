@@ -1,7 +1,7 @@
 Imports System.IO
 Imports TPS624xx
 
-''' <summary>Job 18: macro files, listed and run by fclsMacro.</summary>
+''' <summary>Macro files, listed and run by fclsMacro.</summary>
 Public Class MacroTests
     ''' <summary>Loads the lines as a macro file from the File menu and hands the macro window to use.</summary>
     Private Shared Sub RunMacro(ByVal f As frmGUI, ByVal lines As String(), ByVal use As Action(Of fclsMacro))

@@ -1,6 +1,6 @@
 Imports TPS624xx
 
-''' <summary>Jobs 15 to 17 and 19: the Help links, File > Exit, Test Mode and the disclaimer.</summary>
+''' <summary>The Help links, File > Exit, Test Mode and the disclaimer.</summary>
 Public Class MenuTests
     <Fact>
     Public Sub Datasheet_link_goes_to_the_desktop_which_has_no_browser_here_so_URL_not_Found()
@@ -50,7 +50,7 @@ Public Class MenuTests
     End Sub
 
     ''' <summary>
-    ''' Job 16 ends the process (End in CloseSoftware), so this goes up to it: the File menu offers
+    ''' File > Exit ends the process (End in CloseSoftware), so this goes up to it: the File menu offers
     ''' the item whose caption MenuItemPressed takes as "Exit".
     ''' </summary>
     <Fact>

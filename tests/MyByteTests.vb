@@ -1,6 +1,6 @@
 Imports ByteControl
 
-''' <summary>Job 21: the myByte control, used as a library's caller uses it.</summary>
+''' <summary>The myByte control, used as a library's caller uses it.</summary>
 Public Class MyByteTests
     Private Shared Function Shown(ByVal bits As myByte) As Form
         Dim host As New Form

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports TPS624xx
 
-''' <summary>Job 14: the preferences, kept in preferences.xml beside the program.</summary>
+''' <summary>The preferences, kept in preferences.xml beside the program.</summary>
 Public Class PreferencesTests
     Private Const FileName As String = "preferences.xml"
 

@@ -1,6 +1,6 @@
 Imports TPS624xx
 
-''' <summary>Jobs 5 to 11: editing, writing and showing the three registers on the main window.</summary>
+''' <summary>Editing, writing and showing the three registers on the main window.</summary>
 Public Class RegisterEditingTests
     <Fact>
     Public Sub Clicking_a_bit_flips_it_updates_the_label_and_marks_the_row_unwritten()

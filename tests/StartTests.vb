@@ -1,6 +1,6 @@
 Imports TPS624xx
 
-''' <summary>Jobs 1 to 4: the start, Select IC, the Connections dialog and the bridge connection.</summary>
+''' <summary>The start, Select IC, the Connections dialog and the bridge connection.</summary>
 Public Class StartTests
     <Fact>
     Public Sub Splash_shows_the_version_and_SelectIC_opens_the_main_window_for_the_chosen_part()
